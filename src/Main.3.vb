@@ -277,9 +277,8 @@ Partial Public Class Main
 
             If WAGOLIVE Then
 
-                ' mWAGO must be a ModbusMasterUdp, or this cast throws. The connection is opened
-                ' and closed again on every poll.
-                DirectCast(mWAGO, ModbusMasterUdp).Port = WAGOPORT
+                ' The connection is opened and closed again on every poll.
+                mWAGO.Port = WAGOPORT
                 mWAGO.Connect(WAGOIP)
                 ' The failure count goes up on every failed read, and any successful read sets it
                 ' back to 0. A good fault-code read therefore clears the count even when the coil
