@@ -43,7 +43,7 @@ Partial Public Class Main
 
     ''' General
     Private WAGOLIVE As Boolean = True
-    Private WAGOIP As String = "192.168.99.110"
+    Private WAGOIP As String = My.Settings.WagoIP
     ''' <summary>
     ''' 502 is the standard Modbus TCP port. It is held as a string, not a number.
     ''' </summary>

@@ -73,6 +73,15 @@ Namespace My
                 Return CType(Me("DBConnection"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("192.168.99.110")>  _
+        Public ReadOnly Property WagoIP() As String
+            Get
+                Return CType(Me("WagoIP"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
