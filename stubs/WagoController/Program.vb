@@ -18,6 +18,7 @@ Module Program
         StateFile = args(0)
         Dim port As Integer = If(args.Length > 1, CInt(args(1)), 502)
         Dim listener As New TcpListener(IPAddress.Loopback, port)
+        listener.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
         listener.Start()
         Console.WriteLine("WAGO stand-in on 127.0.0.1:" & port & ", state from " & StateFile)
         Do
