@@ -332,9 +332,10 @@ Partial Public Class Main
             End If
 
         Catch ex As Exception
-            ' An exception ends the program only once more than 20 failed reads have been counted.
-            ' Exceptions do not add to that count, so earlier exceptions are ignored and that tick
-            ' keeps the previous values.
+            ' An exception counts as a failed read, and past 20 failures in a row it ends the
+            ' program.
+            mWAGO.Disconnect()
+            WAGOFAILEDREADATTEMPTS += 1
             If WAGOFAILEDREADATTEMPTS > 20 Then
                 MessageBox.Show("WAGO Connection Problem:" & ex.Message, _
                    "READ REGISTERS", MessageBoxButtons.OK, MessageBoxIcon.Information)

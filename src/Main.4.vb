@@ -76,8 +76,10 @@ Partial Public Class Main
                 End If
             End If
         Catch ex As System.Exception
-            ' Once the failure limit is passed, an exception here ends the whole application
-            ' through End rather than only stopping PLC access.
+            ' An exception counts as a failed attempt. Once the failure limit is passed, it ends the
+            ' whole application through End rather than only stopping PLC access.
+            mWAGO.Disconnect()
+            WAGOFAILEDREADATTEMPTS += 1
             If WAGOFAILEDREADATTEMPTS > 20 Then
                 MessageBox.Show("WAGO Connection Problem:" & ex.Message, "READ REGISTERS", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End
@@ -115,6 +117,8 @@ Partial Public Class Main
                 End If
             End If
         Catch ex As System.Exception
+            mWAGO.Disconnect()
+            WAGOFAILEDREADATTEMPTS += 1
             If WAGOFAILEDREADATTEMPTS > 20 Then
                 MessageBox.Show("WAGO Connection Problem:" & ex.Message, "READ REGISTERS", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End
@@ -163,7 +167,8 @@ Partial Public Class Main
                 End If
             End If
         Catch ex As System.Exception
-            ' Unlike the read routines, an exception here counts as a failed attempt.
+            ' As in the read routines, an exception counts as a failed attempt.
+            mWAGO.Disconnect()
             WAGOFAILEDREADATTEMPTS += 1
             If WAGOFAILEDREADATTEMPTS > 20 Then
                 MessageBox.Show("WAGO Connection Problem:" & ex.Message, "READ REGISTERS", MessageBoxButtons.OK, MessageBoxIcon.Information)
