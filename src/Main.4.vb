@@ -104,10 +104,9 @@ Partial Public Class Main
                     WAGOFAILEDREADATTEMPTS = 0
                 End If
                 If (wagoReadDataThermacouple IsNot Nothing) = True Then
-                    ' A register value above 32767 does not fit in Short and raises
-                    ' OverflowException, which the Catch handles.
-                    Temperature1 = wagoReadDataThermacouple(0)
-                    Temperature2 = wagoReadDataThermacouple(1)
+                    ' Each register holds a signed 16-bit value, so one above 32767 is below zero.
+                    Temperature1 = BitConverter.ToInt16(BitConverter.GetBytes(wagoReadDataThermacouple(0)), 0)
+                    Temperature2 = BitConverter.ToInt16(BitConverter.GetBytes(wagoReadDataThermacouple(1)), 0)
                 End If
 
                 mWAGO.Disconnect()
