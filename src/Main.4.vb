@@ -21,9 +21,10 @@ Partial Public Class Main
                 End If
 
                 ' Each of the WAGOLOADCELLSAMPLEQTY passes adds one reading per register, and the
-                ' totals are divided afterwards. For example, 3 samples of 100, 102 and 104
-                ' average to 102. With a count of zero no reads happen and 0/0 leaves each value
-                ' as NaN.
+                ' totals are divided afterwards by the number of reads that succeeded. For example,
+                ' 3 samples of 100, 102 and 104 average to 102. With no good read 0/0 leaves each
+                ' value as NaN.
+                Dim samplesB As Integer = 0, samplesR As Integer = 0
                 For j = 1 To WAGOLOADCELLSAMPLEQTY
                     result = mWAGO.ReadHoldingRegisters(WAGOUNITID, WAGOSTARTADDRESSLOADCELL_B, WAGOREADLENGTHLOADCELL_B, wagoReadDataLoadCell_B)
                     ' Any success resets the counter, so only an unbroken run of failures across
@@ -33,6 +34,7 @@ Partial Public Class Main
                     Else
                         WAGOFAILEDREADATTEMPTS = 0
                     End If
+                    Dim goodB As Boolean = result.Value = 0
 
                     result = mWAGO.ReadHoldingRegisters(WAGOUNITID, WAGOSTARTADDRESSLOADCELL_R, WAGOREADLENGTHLOADCELL_R, wagoReadDataLoadCell_R)
                     If result.Value <> 0 Then
@@ -40,14 +42,15 @@ Partial Public Class Main
                     Else
                         WAGOFAILEDREADATTEMPTS = 0
                     End If
-                    ' The B and R arrays are summed whatever the two results were, so a failed
-                    ' read adds whatever the array last held.
-                    If (wagoReadDataLoadCell_B IsNot Nothing) = True Then
+                    ' A failed read is left out, so the average takes nothing that the array last held.
+                    If (wagoReadDataLoadCell_B IsNot Nothing) = True AndAlso goodB Then
+                        samplesB += 1
                         For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_B - 1)
                             LoadCell_B(i) += wagoReadDataLoadCell_B(i)
                         Next
                     End If
-                    If (wagoReadDataLoadCell_R IsNot Nothing) = True Then
+                    If (wagoReadDataLoadCell_R IsNot Nothing) = True AndAlso result.Value = 0 Then
+                        samplesR += 1
                         For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_R - 1)
                             LoadCell_R(i) += wagoReadDataLoadCell_R(i)
                         Next
@@ -55,12 +58,12 @@ Partial Public Class Main
                 Next
                 If (wagoReadDataLoadCell_B IsNot Nothing) = True Then
                     For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_B - 1)
-                        LoadCell_B(i) = LoadCell_B(i) / WAGOLOADCELLSAMPLEQTY
+                        LoadCell_B(i) = LoadCell_B(i) / samplesB
                     Next
                 End If
                 If (wagoReadDataLoadCell_R IsNot Nothing) = True Then
                     For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_R - 1)
-                        LoadCell_R(i) = LoadCell_R(i) / WAGOLOADCELLSAMPLEQTY
+                        LoadCell_R(i) = LoadCell_R(i) / samplesR
                     Next
                 End If
 
