@@ -1,9 +1,4 @@
-Imports System.Threading
-Imports System.Threading.Timer
-Imports System.Threading.ThreadPool
 Imports WagoModbusNet
-Imports WagoModbusNet.ModbusMasterTcp
-Imports System.Net.Sockets
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Main
