@@ -1,5 +1,4 @@
 Partial Class Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents gbManualInputs As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox

@@ -1,7 +1,6 @@
 Imports WagoModbusNet
 
 Partial Public Class Main
-    Inherits System.Windows.Forms.Form
 
     Private Sub ReadPLC_LoadCell()
         Dim result As wmnRet

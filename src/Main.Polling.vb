@@ -1,7 +1,6 @@
 Imports WagoModbusNet
 
 Partial Public Class Main
-    Inherits Form
 
     Private Sub RefreshScreen()
         ' Each box shows the B and R readings for one cell. txtLoadCellN shows index N-1, so both
