@@ -195,7 +195,7 @@ Partial Public Class Main
         CycleStartRedOutput = 0
         WritePLC()
     End Sub
-    Private Sub bntCycleStartRedOutput_Click(sender As Object, e As EventArgs) Handles btnCycleStartRedOutput.Click
+    Private Sub btnCycleStartRedOutput_Click(sender As Object, e As EventArgs) Handles btnCycleStartRedOutput.Click
         CycleStartGreenOutput = 0
         CycleStartYellowOutput = 0
         CycleStartRedOutput = 1

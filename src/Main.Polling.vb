@@ -289,7 +289,7 @@ Partial Public Class Main
                 Else
                     WAGOFAILEDREADATTEMPTS = WAGOFAILEDREADATTEMPTS + 1
                 End If
-                retVal = DirectCast(mWAGO, ModbusMaster).ReadHoldingRegisters(WAGOUNITID, WAGOSTARTADDRESSFAULTCODE, WAGOREADLENGHTFAULTCODE, wagoReadDataFaultCode)
+                retVal = DirectCast(mWAGO, ModbusMaster).ReadHoldingRegisters(WAGOUNITID, WAGOSTARTADDRESSFAULTCODE, WAGOREADLENGTHFAULTCODE, wagoReadDataFaultCode)
                 If retVal.Value = 0 Then
                     WAGOFAILEDREADATTEMPTS = 0
                 Else

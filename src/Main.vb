@@ -77,19 +77,19 @@ Partial Public Class Main
     Private WAGOSTARTADDRESSINPUT As UShort = 12295 ''READ DATA STARTING ADDRESS 3007
 
 
-    ''' Read Faut Code
-    Private WAGOREADLENGHTFAULTCODE As UShort = 1
+    ''' Read Fault Code
+    Private WAGOREADLENGTHFAULTCODE As UShort = 1
     ''' <summary>
     ''' 12290 is &amp;H3002.
     ''' </summary>
     Private WAGOSTARTADDRESSFAULTCODE As UShort = 12290
     ''' <summary>
     ''' The array is sized when the form is constructed, and field initializers run in declaration
-    ''' order. WAGOREADLENGHTFAULTCODE must therefore stay declared above this line. If it moved
+    ''' order. WAGOREADLENGTHFAULTCODE must therefore stay declared above this line. If it moved
     ''' below, it would still be 0 here and the array would hold a single element. With a length of
     ''' 1 the upper bound is 1, so the array has two elements.
     ''' </summary>
-    Dim wagoReadDataFaultCode(WAGOREADLENGHTFAULTCODE) As UShort
+    Dim wagoReadDataFaultCode(WAGOREADLENGTHFAULTCODE) As UShort
 
     Dim WAGOWRITELENGTHOUTPUT As UShort = 7
     ''' <summary>
