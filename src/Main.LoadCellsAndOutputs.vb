@@ -8,12 +8,12 @@ Partial Public Class Main
             If WAGOLIVE = True Then
                 mWAGO.Port = WAGOPORT
                 mWAGO.Connect(WAGOIP)
-                If (wagoReadDataLoadCell_B IsNot Nothing) = True Then
+                If wagoReadDataLoadCell_B IsNot Nothing Then
                     For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_B - 1)
                         LoadCell_B(i) = 0
                     Next
                 End If
-                If (wagoReadDataLoadCell_R IsNot Nothing) = True Then
+                If wagoReadDataLoadCell_R IsNot Nothing Then
                     For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_R - 1)
                         LoadCell_R(i) = 0
                     Next
@@ -42,25 +42,25 @@ Partial Public Class Main
                         WAGOFAILEDREADATTEMPTS = 0
                     End If
                     ' A failed read is left out, so the average takes nothing that the array last held.
-                    If (wagoReadDataLoadCell_B IsNot Nothing) = True AndAlso goodB Then
+                    If wagoReadDataLoadCell_B IsNot Nothing AndAlso goodB Then
                         samplesB += 1
                         For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_B - 1)
                             LoadCell_B(i) += wagoReadDataLoadCell_B(i)
                         Next
                     End If
-                    If (wagoReadDataLoadCell_R IsNot Nothing) = True AndAlso result.Value = 0 Then
+                    If wagoReadDataLoadCell_R IsNot Nothing AndAlso result.Value = 0 Then
                         samplesR += 1
                         For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_R - 1)
                             LoadCell_R(i) += wagoReadDataLoadCell_R(i)
                         Next
                     End If
                 Next
-                If (wagoReadDataLoadCell_B IsNot Nothing) = True Then
+                If wagoReadDataLoadCell_B IsNot Nothing Then
                     For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_B - 1)
                         LoadCell_B(i) = LoadCell_B(i) / samplesB
                     Next
                 End If
-                If (wagoReadDataLoadCell_R IsNot Nothing) = True Then
+                If wagoReadDataLoadCell_R IsNot Nothing Then
                     For i As Integer = 0 To (WAGOREADLENGTHLOADCELL_R - 1)
                         LoadCell_R(i) = LoadCell_R(i) / samplesR
                     Next
@@ -105,7 +105,7 @@ Partial Public Class Main
                 Else
                     WAGOFAILEDREADATTEMPTS = 0
                 End If
-                If (wagoReadDataThermacouple IsNot Nothing) = True Then
+                If wagoReadDataThermacouple IsNot Nothing Then
                     ' Each register holds a signed 16-bit value, so one above 32767 is below zero.
                     Temperature1 = BitConverter.ToInt16(BitConverter.GetBytes(wagoReadDataThermacouple(0)), 0)
                     Temperature2 = BitConverter.ToInt16(BitConverter.GetBytes(wagoReadDataThermacouple(1)), 0)

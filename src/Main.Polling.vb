@@ -282,14 +282,14 @@ Partial Public Class Main
                 ' The failure count goes up on every failed read, and any successful read sets it
                 ' back to 0. A good fault-code read therefore clears the count even when the coil
                 ' read before it failed.
-                retVal = DirectCast(mWAGO, ModbusMaster).ReadCoils(WAGOUNITID, WAGOSTARTADDRESSINPUT, WAGOREADLENGTHINPUT, wagoReadDataInputs)
+                retVal = mWAGO.ReadCoils(WAGOUNITID, WAGOSTARTADDRESSINPUT, WAGOREADLENGTHINPUT, wagoReadDataInputs)
 
                 If retVal.Value = 0 Then
                     WAGOFAILEDREADATTEMPTS = 0
                 Else
                     WAGOFAILEDREADATTEMPTS = WAGOFAILEDREADATTEMPTS + 1
                 End If
-                retVal = DirectCast(mWAGO, ModbusMaster).ReadHoldingRegisters(WAGOUNITID, WAGOSTARTADDRESSFAULTCODE, WAGOREADLENGTHFAULTCODE, wagoReadDataFaultCode)
+                retVal = mWAGO.ReadHoldingRegisters(WAGOUNITID, WAGOSTARTADDRESSFAULTCODE, WAGOREADLENGTHFAULTCODE, wagoReadDataFaultCode)
                 If retVal.Value = 0 Then
                     WAGOFAILEDREADATTEMPTS = 0
                 Else
