@@ -107,7 +107,7 @@ Public Class JobTests
     End Sub
 End Class
 
-''' <summary>Job 8: no controller listens, so every call fails.</summary>
+''' <summary>Connection loss: no controller listens, so every call fails.</summary>
 Public Class ConnectionLossTests
     <Fact>
     Public Sub PastTwentyFailuresAMessageShowsOnceAndPollingStops()
